@@ -212,9 +212,9 @@ Public Class Form1
                 COL = Color.FromArgb(102, 204, 153)
             Case 123
                 COL = Color.FromArgb(102, 204, 178)
-            Case 143
-                COL = Color.FromArgb(102, 204, 204)
             Case 133
+                COL = Color.FromArgb(102, 204, 204)
+            Case 143
                 COL = Color.FromArgb(102, 178, 204)
             Case 153
                 COL = Color.FromArgb(102, 153, 204)
@@ -377,7 +377,7 @@ Public Class Form1
             Case 226
                 COL = Color.FromArgb(127, 0, 95)
             Case 236
-                COL = Color.FromArgb(127, 0, 61)
+                COL = Color.FromArgb(127, 0, 63)
             Case 246
                 COL = Color.FromArgb(127, 0, 31)
             Case 17
