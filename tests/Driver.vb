@@ -35,17 +35,23 @@ Public Module Driver
         GetType(Control).GetMethod(stage, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New KeyEventArgs(k)})
     End Sub
 
+    Public Function NewFolder() As String
+        Return IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
+    End Function
+
     ''' <summary>
-    ''' Writes text to a new .tmp file in Shift_JIS, runs the named job on it in a child process
-    ''' whose HOME is that folder, and returns what the file holds afterwards.
+    ''' Writes text to a.tmp in Shift_JIS, in home or in a new folder, runs the named job on it in a
+    ''' child process whose home (and so whose settings) is that folder, and returns what the file
+    ''' holds afterwards.
     ''' </summary>
-    Public Function Drive(job As String, text As String) As String
-        Dim dir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
-        Dim file = IO.Path.Combine(dir, "a.tmp")
+    Public Function Drive(job As String, text As String, Optional home As String = Nothing) As String
+        home = If(home, NewFolder())
+        Dim file = IO.Path.Combine(home, "a.tmp")
         IO.File.WriteAllText(file, text, SJIS)
         Dim info As New ProcessStartInfo("mono", $"""{New Uri(GetType(Driver).Assembly.CodeBase).LocalPath}"" {job} ""{file}""") With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
-        info.EnvironmentVariables("HOME") = dir
+        info.EnvironmentVariables("HOME") = home
+        info.EnvironmentVariables("XDG_DATA_HOME") = home
         Using p = Process.Start(info)
             Dim output = p.StandardOutput.ReadToEndAsync(), errors = p.StandardError.ReadToEndAsync()
             If Not p.WaitForExit(60000) Then p.Kill()
