@@ -40,13 +40,13 @@ Public Module Driver
     End Function
 
     ''' <summary>
-    ''' Writes text to a.tmp in Shift_JIS, in home or in a new folder, runs the named job on it in a
+    ''' Writes text to the file name (a.tmp) in Shift_JIS, in home or in a new folder, runs the named job on it in a
     ''' child process whose home (and so whose settings) is that folder, and returns what the file
     ''' holds afterwards.
     ''' </summary>
-    Public Function Drive(job As String, text As String, Optional home As String = Nothing) As String
+    Public Function Drive(job As String, text As String, Optional home As String = Nothing, Optional name As String = "a.tmp") As String
         home = If(home, NewFolder())
-        Dim file = IO.Path.Combine(home, "a.tmp")
+        Dim file = IO.Path.Combine(home, name)
         IO.File.WriteAllText(file, text, SJIS)
         Dim info As New ProcessStartInfo("mono", $"""{New Uri(GetType(Driver).Assembly.CodeBase).LocalPath}"" {job} ""{file}""") With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
@@ -54,7 +54,7 @@ Public Module Driver
         info.EnvironmentVariables("XDG_DATA_HOME") = home
         Using p = Process.Start(info)
             Dim output = p.StandardOutput.ReadToEndAsync(), errors = p.StandardError.ReadToEndAsync()
-            If Not p.WaitForExit(60000) Then p.Kill()
+            If Not p.WaitForExit(30000) Then p.Kill()
             Assert.True(p.HasExited AndAlso p.ExitCode = 0, job & " failed: " & output.Result & errors.Result)
         End Using
         Return IO.File.ReadAllText(file, SJIS)

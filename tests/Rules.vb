@@ -14,4 +14,21 @@ Public Class Rules
             Assert.Equal(Color.FromArgb(127, 0, 63), f.COL(236))
         End Using
     End Sub
+
+    ' Job 4: with colouring on, only plain single-line text is wrapped; the file is Shift_JIS.
+    <Theory>
+    <InlineData(True, False, "φ10", "{\C3;φ10}")>
+    <InlineData(True, False, "A;B", "A;B")>
+    <InlineData(True, False, "R<>", "R<>")>
+    <InlineData(True, True, "A", "A")>
+    <InlineData(False, False, "A", "A")>
+    Public Sub OnlyPlainSingleLineTextIsColoured(colour As Boolean, multi As Boolean, text As String, written As String)
+        A_DIME.My.MySettings.Default.COL_ENABLE = colour
+        A_DIME.My.MySettings.Default.SET_COL = 3
+        Using f As New Form1 With {.TEMPFILE = IO.Path.GetTempFileName(), .MULTI = multi}
+            f.TextBox1.Text = text
+            f.KAKIKOMI()
+            Assert.Equal(SJIS.GetBytes(written), IO.File.ReadAllBytes(f.TEMPFILE))
+        End Using
+    End Sub
 End Class
