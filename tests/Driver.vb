@@ -40,9 +40,9 @@ Public Module Driver
     End Function
 
     ''' <summary>
-    ''' Writes text to the file name (a.tmp) in Shift_JIS, in home or in a new folder, runs the named job on it in a
-    ''' child process whose home (and so whose settings) is that folder, and returns what the file
-    ''' holds afterwards.
+    ''' Writes text in Shift_JIS to the file name (a.tmp) in home or in a new folder, runs the named
+    ''' job on it in a child process whose home (and so whose settings) is that folder, and returns
+    ''' what the file holds afterwards.
     ''' </summary>
     Public Function Drive(job As String, text As String, Optional home As String = Nothing, Optional name As String = "a.tmp") As String
         home = If(home, NewFolder())
