@@ -633,11 +633,11 @@ Public Class Form1
                 GoTo a
             End If
 a:
+            Me.Close()
         Catch ex As Exception
-
+            ' The form stays open, so the text is not lost and can be written again.
+            MsgBox(ex.Message)
         End Try
-        ' Reached whether or not the write succeeded, because the catch above is empty.
-        Me.Close()
     End Sub
 
     Private Sub Form1_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -796,7 +796,7 @@ a:
             End If
         Catch ex As Exception
             ' Any failure while reading or parsing is shown here, and the form still opens.
-            MsgBox(ex)
+            MsgBox(ex.Message)
         End Try
     End Sub
 

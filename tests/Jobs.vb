@@ -49,6 +49,17 @@ Public Class Jobs
     <Fact>
     Public Sub ColouredTextIsShownWithoutItsCode()
         Assert.Equal("φABC", Drive(NameOf(WrapColouredText), "{\C3;ABC}"))
+        Assert.Equal("12", Drive(NameOf(DismissTheFailureAndWrite), "{\C3;"))
+    End Sub
+
+    ' A colour code with nothing after it cannot be read: a message tells so, and the form opens.
+    Public Shared Sub DismissTheFailureAndWrite(f As Form)
+        If TypeOf f IsNot Form1 Then
+            f.DialogResult = DialogResult.OK
+            Return
+        End If
+        CType(f, Form1).TextBox1.Text = "12"
+        CType(f, Form1).Button1.PerformClick()
     End Sub
 
     Public Shared Sub WrapColouredText(f As Form1)
