@@ -696,7 +696,6 @@ a:
     End Sub
 
     Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        Dim S1 As String = "" 'フォーム上の文字
         ' Items are the numbers 1 to 255, and the SelectedItem assignment below finds a match only
         ' among them.
         Dim c As Integer = 1
