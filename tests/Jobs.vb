@@ -1,8 +1,8 @@
 Imports A_DIME
 
 ''' <summary>
-''' One test a job (shared/NOTES.md), each driven in a child process (see Driver): the Sub that a
-''' Fact names is what the user does there, and the Fact checks what the file holds afterwards.
+''' One test for each thing the program does, each driven in a child process (see Driver): the Sub
+''' that a Fact names is what the user does there, and the Fact checks what the file holds afterwards.
 ''' </summary>
 Public Class Jobs
     Private Shared ReadOnly Command As String = "MTEXTED " & New Uri(GetType(Form1).Assembly.CodeBase).LocalPath & vbCr

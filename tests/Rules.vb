@@ -15,7 +15,7 @@ Public Class Rules
         End Using
     End Sub
 
-    ' Job 4: with colouring on, only plain single-line text is wrapped; the file is Shift_JIS.
+    ' With colouring on, only plain single-line text is wrapped; the file is Shift_JIS.
     <Theory>
     <InlineData(True, False, "φ10", "{\C3;φ10}")>
     <InlineData(True, False, "A;B", "A;B")>
